@@ -65,6 +65,8 @@ Public Class TestsVBTour
 
     <Fact>
     Public Sub ConnexionRefusee_AfficheUtilisateurInconnuEtLaisseLaFenetreOuverte()
+        ' Vérifié d'abord : une connexion acceptée ouvrirait la fenêtre principale, modale
+        Assert.False(IUSecurite.IUAuthentifier("Fuller", "nancy"))
         Using fenetre As New FrmAuthentification
             fenetre.Show()
             fenetre.txtUtilisateur.Text = "Fuller"
