@@ -110,6 +110,7 @@ Public Class TestsVBTour
                                       Dim boite As Form = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.Modal)
                                       If boite Is Nothing AndAlso etape Mod 2 = 0 Then
                                           Dim fenetre As FrmAuthentification = Application.OpenForms.OfType(Of FrmAuthentification)().Single()
+                                          ' Sous Mono, un contrôle dont le Paint a levé n'est plus repeint : la seconde panne en prend un autre
                                           Panne(If(etape = 0, CType(fenetre.btnOK, Control), fenetre.btnAnnuler))
                                           etape += 1
                                       ElseIf Not (boite Is Nothing) Then
