@@ -26,8 +26,8 @@ Module ModMain
 
         Try
             ' Index 1 appears twice, so two line breaks separate the message from the stack trace.
-            Dim m_msg As String = String.Format("{0} {1} {1} {2}", exc.Message, Chr(13) & Chr(10), exc.StackTrace)
-            reponse = MessageBox.Show(m_msg, "Exception non gérée", MessageBoxButtons.AbortRetryIgnore, _
+            Dim message As String = String.Format("{0} {1} {1} {2}", exc.Message, vbCrLf, exc.StackTrace)
+            reponse = MessageBox.Show(message, "Exception non gérée", MessageBoxButtons.AbortRetryIgnore, _
                                         MessageBoxIcon.Error)
         Catch
             ' Whatever the user picks in this fallback dialog, the Finally exits.
