@@ -10,7 +10,7 @@ Public Class IUSecurite
     'Le code contenu dans ce fichier n'est donné qu'a titre illustratif
     Private Const ROLE_VICEPRESIDENT As String = "Vice President, Sales"
     Private Const ROLE_SALESMANAGER As String = "Sales Manager"
-    Private Const ROLE_SALEREPRESENTATIVE As String = "Sales Representative"
+    Private Const ROLE_SALESREPRESENTATIVE As String = "Sales Representative"
 
     Friend Shared Function IUAuthentifier(ByVal NomUtilisateur As String, ByVal MotDePasse As String) As Boolean
         Dim authentification As Securite.IAuthentification = Fabrique.FabriqueLaClasseAuthentification
@@ -36,8 +36,7 @@ Public Class IUSecurite
         ' all three disabled.
         f.btnVicePresident.Enabled = principal.IsInRole(ROLE_VICEPRESIDENT)
         f.btnSalesManager.Enabled = principal.IsInRole(ROLE_SALESMANAGER)
-        f.btnSalesRepresentative.Enabled = principal.IsInRole(ROLE_SALEREPRESENTATIVE)
-        principal = Nothing
+        f.btnSalesRepresentative.Enabled = principal.IsInRole(ROLE_SALESREPRESENTATIVE)
     End Sub
 
 End Class
