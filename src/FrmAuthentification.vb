@@ -13,16 +13,16 @@ Partial Public Class FrmAuthentification
     End Sub
 
     Sub Transition()
-        Dim du As Double = 0.02
+        Dim pas As Double = 0.02
         Try
             ' Setting is a percent step, e.g. 5 gives 0.05 and about 20 steps; if conversion
             ' throws, the 0.02 default stays, and zero or below skips the fade.
-            du = CType(Configuration.ConfigurationSettings.AppSettings("Transition"), Integer) / 100.0
+            pas = CType(Configuration.ConfigurationSettings.AppSettings("Transition"), Integer) / 100.0
         Catch
         Finally
             Dim i As Double
-            If du > 0 Then
-                For i = 0 To 1 Step du
+            If pas > 0 Then
+                For i = 0 To 1 Step pas
                     Me.Opacity = i
                     ' Load runs before the form is shown, so each step must be pumped to repaint.
                     Application.DoEvents()
